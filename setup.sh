@@ -14,11 +14,12 @@ fi
 DIR=/var/tmp/pregestionfotos-db
 BIN=$(ls -d /usr/lib/postgresql/*/bin | tail -1)
 PG="runuser -u postgres --"
+export PGHOST=127.0.0.1 PGPORT=55432 PGUSER=postgres
 mkdir -p $DIR && chown postgres: $DIR
 [ -f $DIR/data/PG_VERSION ] || $PG $BIN/initdb -A trust -U postgres -D $DIR/data >/dev/null
 $PG $BIN/pg_ctl -D $DIR/data status >/dev/null ||
-    $PG $BIN/pg_ctl -D $DIR/data -l $DIR/log -w -o "-c listen_addresses=127.0.0.1 -p 55432 -k $DIR" start >/dev/null
-if ! psql -h 127.0.0.1 -p 55432 -U postgres -tAc "SELECT 1 FROM pg_database WHERE datname = 'pregestionfotos'" | grep -q 1; then
-    createdb -h 127.0.0.1 -p 55432 -U postgres pregestionfotos
-    psql -h 127.0.0.1 -p 55432 -U postgres -d pregestionfotos -q -v ON_ERROR_STOP=1 -f src/PREGestionFotos.sql
+    $PG $BIN/pg_ctl -D $DIR/data -l $DIR/log -w -o "-c listen_addresses=127.0.0.1 -p $PGPORT -k $DIR" start >/dev/null
+if ! psql -tAc "SELECT 1 FROM pg_database WHERE datname = 'pregestionfotos'" | grep -q 1; then
+    createdb pregestionfotos
+    psql -d pregestionfotos -q -v ON_ERROR_STOP=1 -f src/PREGestionFotos.sql
 fi

@@ -9,13 +9,11 @@ Namespace Global.PREHerramientaBuscar
     Public Class FRMBuscar
 
         Private dvDatos As DataView
-        Private strColDescripcion As String
         Private strColID As String = ""
 
         ' The only caller passes pFiltro and pOrden empty and pDatos Nothing; they are not used.
         Public Sub New(ByVal pColID As String, ByVal pColDescripcion As String, ByVal pSQL As String, ByVal pFiltro As String, ByVal pOrden As String, ByVal pDatos As Object)
             Me.InitializeComponent()
-            strColDescripcion = pColDescripcion
             dvDatos = New NEGGeneralAdvGrid.SQL().EjecutarSelect(pSQL, CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso)).DefaultView
             Me.lstDatos.DisplayMember = pColDescripcion
             Me.lstDatos.ValueMember = pColID
@@ -31,7 +29,7 @@ Namespace Global.PREHerramientaBuscar
         Private Sub txtBuscar_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBuscar.TextChanged
             ' LIKE treats * % [ ] as wildcards: each one typed is matched as itself.
             Dim pTexto As String = Regex.Replace(Me.txtBuscar.Text.Replace("'", "''"), "[\[\]*%]", "[$0]")
-            dvDatos.RowFilter = "[" & strColDescripcion & "] LIKE '%" & pTexto & "%'"
+            dvDatos.RowFilter = "[" & Me.lstDatos.DisplayMember & "] LIKE '%" & pTexto & "%'"
         End Sub
 
         Private Sub Elegir(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAceptar.Click, lstDatos.DoubleClick
