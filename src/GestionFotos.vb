@@ -83,17 +83,17 @@ Public Class GestionFotos
             End If
             'Foto
             If Me.txtRutaFoto.Text <> "" Then
-                GuardarFoto(CInt(Me.Residente_id.Text), Me.txtRutaFoto.Text, TipoFotoAlojar.UploadFOTOResidente)
+                If Not GuardarFoto(CInt(Me.Residente_id.Text), Me.txtRutaFoto.Text, TipoFotoAlojar.UploadFOTOResidente) Then Exit Sub
                 boolAlojar = True
             End If
             'NIF
             If Me.txtRutaNIF.Text <> "" Then
-                GuardarFoto(CInt(Me.Residente_id.Text), Me.txtRutaNIF.Text, TipoFotoAlojar.UploadNIFResidente)
+                If Not GuardarFoto(CInt(Me.Residente_id.Text), Me.txtRutaNIF.Text, TipoFotoAlojar.UploadNIFResidente) Then Exit Sub
                 boolAlojar = True
             End If
             'NASS
             If Me.txtRutaNASS.Text <> "" Then
-                GuardarFoto(CInt(Me.Residente_id.Text), Me.txtRutaNASS.Text, TipoFotoAlojar.UploadNASSResidente)
+                If Not GuardarFoto(CInt(Me.Residente_id.Text), Me.txtRutaNASS.Text, TipoFotoAlojar.UploadNASSResidente) Then Exit Sub
                 boolAlojar = True
             End If
 
@@ -146,11 +146,11 @@ Public Class GestionFotos
         UploadFOTOResidente
     End Enum
     'Guardamos la foto para un residente dado,con su RutaFoto y idrespectivo a donde se va a guardar,y el tipo de la foto con lo que se decide que campo iría.
-    Public Sub GuardarFoto(ByVal pidResidente As Integer, ByVal pRutaFoto As String, ByVal pTipoFotoAlojar As TipoFotoAlojar)
+    Public Function GuardarFoto(ByVal pidResidente As Integer, ByVal pRutaFoto As String, ByVal pTipoFotoAlojar As TipoFotoAlojar) As Boolean
         Dim pNombreCampoFoto As String
         Try
             Dim nombre As String = pRutaFoto
-            Dim msFoto As New System.IO.FileStream(nombre, IO.FileMode.OpenOrCreate, IO.FileAccess.Read)
+            Dim msFoto As New System.IO.FileStream(nombre, IO.FileMode.Open, IO.FileAccess.Read)
 
             ' Each enum value maps to a stored procedure with the same name, so a new image type
             ' needs both an enum member and a matching Case.
@@ -174,10 +174,12 @@ Public Class GestionFotos
             ' Puedo insertar una imagen con un parametro de cualquier 
             'otro tipo, como un simple String.
             NGSQL.EjecutarProcedimientoAlmacenado(pNombreCampoFoto, imagen, pidResidente, CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso))
+            Return True
         Catch ex As Exception
             MessageBox.Show(ex.Message, "GuardarFoto", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return False
         End Try
-    End Sub
+    End Function
 
 #End Region
 

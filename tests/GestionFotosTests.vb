@@ -93,6 +93,12 @@ Public Class GestionFotosTests
         Assert.That(fila.Rows.Count, [Is].EqualTo(1))
         Assert.That(fila.Rows(0)("NASS"), [Is].EqualTo(IO.File.ReadAllBytes(Texto("txtRutaNASS").Text)))
         Assert.That(fila.Rows(0)("FOTO"), [Is].EqualTo(IO.File.ReadAllBytes(Texto("txtRutaFoto").Text)))
+
+        ' A path to no file: the error shows, nothing is reported as stored, and the FOTO stays.
+        Texto("txtRutaFoto").Text = IO.Path.Combine(IO.Path.GetTempPath(), "PREGestionFotosAusente.jpg")
+        Assert.That(Responder(Sub() Pulsar("BtnAlojarFoto")), [Is].EqualTo({"GuardarFoto"}))
+        Assert.That(Consultar("SELECT FOTO FROM ResFoto WHERE idResidente = $1", 1).Rows(0)("FOTO"), [Is].EqualTo(fila.Rows(0)("FOTO")))
+        Assert.That(IO.File.Exists(Texto("txtRutaFoto").Text), [Is].False)
     End Sub
 
     <Test>
