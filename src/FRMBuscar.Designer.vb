@@ -4,21 +4,6 @@ Namespace Global.PREHerramientaBuscar
     Partial Class FRMBuscar
         Inherits System.Windows.Forms.Form
 
-        'Form reemplaza a Dispose para limpiar la lista de componentes.
-        <System.Diagnostics.DebuggerNonUserCode()> _
-        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-            Try
-                If disposing AndAlso components IsNot Nothing Then
-                    components.Dispose()
-                End If
-            Finally
-                MyBase.Dispose(disposing)
-            End Try
-        End Sub
-
-        'Requerido por el Diseñador de Windows Forms
-        Private components As System.ComponentModel.IContainer
-
         <System.Diagnostics.DebuggerStepThrough()> _
         Private Sub InitializeComponent()
             Me.txtBuscar = New System.Windows.Forms.TextBox
