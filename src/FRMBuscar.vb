@@ -14,7 +14,7 @@ Namespace Global.PREHerramientaBuscar
         ' The only caller passes pFiltro and pOrden empty and pDatos Nothing; they are not used.
         Public Sub New(ByVal pColID As String, ByVal pColDescripcion As String, ByVal pSQL As String, ByVal pFiltro As String, ByVal pOrden As String, ByVal pDatos As Object)
             Me.InitializeComponent()
-            dvDatos = New NEGGeneralAdvGrid.SQL().EjecutarSelect(pSQL, CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso)).DefaultView
+            dvDatos = New NEGGeneralAdvGrid.SQL().EjecutarSelect(pSQL, NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia).DefaultView
             Me.lstDatos.DisplayMember = pColDescripcion
             Me.lstDatos.ValueMember = pColID
             Me.lstDatos.DataSource = dvDatos

@@ -78,8 +78,8 @@ Public Class GestionFotos
             If Not ComprobarResFoto(CInt(Me.Residente_id.Text)) Then
                 ' The ResFoto row is created before any image is saved. The VALUES list gives id,
                 ' resident and three NULLs, so it relies on the table's column order.
-                Dim pIdMax As Integer = NGFicha.CalcularIdMaximo("ResFoto", CType(0, NEGGeneral.General.tipoAcceso))
-                NGSQL.EjecutarSQL("INSERT INTO ResFoto VALUES (  " & pIdMax & ", " & CInt(Me.Residente_id.Text) & ", NULL,NULL,NULL)", CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso))
+                Dim pIdMax As Integer = NGFicha.CalcularIdMaximo("ResFoto", NEGGeneral.General.tipoAcceso.Residencia)
+                NGSQL.EjecutarSQL("INSERT INTO ResFoto VALUES (  " & pIdMax & ", " & CInt(Me.Residente_id.Text) & ", NULL,NULL,NULL)", NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia)
             End If
             'Foto
             If Me.txtRutaFoto.Text <> "" Then
@@ -119,7 +119,7 @@ Public Class GestionFotos
     Private Sub ApellidosResidente(ByVal pidResidente As Integer)
         Dim pDtResidente As New DataTable
         Try
-            pDtResidente = NGSQL.EjecutarSelect(" SELECT *  FROM RESIDENTE  WHERE (IDRESIDENTE = " & pidResidente & ")", CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso))
+            pDtResidente = NGSQL.EjecutarSelect(" SELECT *  FROM RESIDENTE  WHERE (IDRESIDENTE = " & pidResidente & ")", NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia)
             ' Rows(0) throws when no resident has this id; the Catch shows the message and leaves
             ' the name box unchanged.
             Me.Residente_Nom.Text = pDtResidente.Rows(0)("NOMBRE").ToString.ToUpper & " " & pDtResidente.Rows(0)("APELLIDO1").ToString.ToUpper & " " & pDtResidente.Rows(0)("APELLIDO2").ToString.ToUpper
@@ -132,7 +132,7 @@ Public Class GestionFotos
         Try
             ' With no rows the function reaches End Function without a Return and yields False; a
             ' failed query also yields False, and both lead the caller to insert.
-            If NGSQL.EjecutarSelect(" SELECT *  FROM ResFoto  WHERE idResidente = " & pidResidente, CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso)).Rows.Count > 0 Then
+            If NGSQL.EjecutarSelect(" SELECT *  FROM ResFoto  WHERE idResidente = " & pidResidente, NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia).Rows.Count > 0 Then
                 Return True
             End If
         Catch ex As Exception
@@ -173,7 +173,7 @@ Public Class GestionFotos
 
             ' Puedo insertar una imagen con un parametro de cualquier 
             'otro tipo, como un simple String.
-            NGSQL.EjecutarProcedimientoAlmacenado(pNombreCampoFoto, imagen, pidResidente, CType(0, NEGGeneralAdvGrid.Grid.tipoAcceso))
+            NGSQL.EjecutarProcedimientoAlmacenado(pNombreCampoFoto, imagen, pidResidente, NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia)
             Return True
         Catch ex As Exception
             MessageBox.Show(ex.Message, "GuardarFoto", MessageBoxButtons.OK, MessageBoxIcon.Information)
