@@ -149,8 +149,7 @@ Public Class GestionFotos
     Public Function GuardarFoto(ByVal pidResidente As Integer, ByVal pRutaFoto As String, ByVal pTipoFotoAlojar As TipoFotoAlojar) As Boolean
         Dim pNombreCampoFoto As String
         Try
-            Dim nombre As String = pRutaFoto
-            Dim msFoto As New System.IO.FileStream(nombre, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim msFoto As New System.IO.FileStream(pRutaFoto, IO.FileMode.Open, IO.FileAccess.Read)
 
             ' Each enum value maps to a stored procedure with the same name, so a new image type
             ' needs both an enum member and a matching Case.
