@@ -2,8 +2,8 @@ Imports Npgsql
 Imports PREGestionFotos
 
 ''' <summary>
-''' The jobs of GestionFotos, run through its own buttons against the database of App.config. The modal
-''' windows that a job opens are answered by a timer: see Responder.
+''' GestionFotos, driven through its own buttons against the database of App.config. The modal
+''' windows that a test opens are answered by a timer: see Responder.
 ''' </summary>
 <TestFixture, NonParallelizable>
 Public Class GestionFotosTests
