@@ -147,32 +147,32 @@ Public Class GestionFotos
     End Enum
     'Guardamos la foto para un residente dado,con su RutaFoto y idrespectivo a donde se va a guardar,y el tipo de la foto con lo que se decide que campo iría.
     Public Function GuardarFoto(ByVal pidResidente As Integer, ByVal pRutaFoto As String, ByVal pTipoFotoAlojar As TipoFotoAlojar) As Boolean
-        Dim pNombreCampoFoto As String
+        Dim pNombreProcedimiento As String
         Try
-            Dim msFoto As New System.IO.FileStream(pRutaFoto, IO.FileMode.Open, IO.FileAccess.Read)
+            Dim fsFoto As New System.IO.FileStream(pRutaFoto, IO.FileMode.Open, IO.FileAccess.Read)
 
             ' Each enum value maps to a stored procedure with the same name, so a new image type
             ' needs both an enum member and a matching Case.
             Select Case pTipoFotoAlojar
                 Case TipoFotoAlojar.UploadNASSResidente
-                    pNombreCampoFoto = "UploadNASSResidente"
+                    pNombreProcedimiento = "UploadNASSResidente"
                 Case TipoFotoAlojar.UploadNIFResidente
-                    pNombreCampoFoto = "UploadNIFResidente"
+                    pNombreProcedimiento = "UploadNIFResidente"
                 Case TipoFotoAlojar.UploadFOTOResidente
-                    pNombreCampoFoto = "UploadFOTOResidente"
+                    pNombreProcedimiento = "UploadFOTOResidente"
             End Select
 
             ' VB declares arrays by upper bound, so Length - 1 gives exactly Length bytes: a
             ' 2048-byte file gives imagen(2047), 2048 elements. A file over Integer.MaxValue bytes
             ' makes CInt throw, which the Catch below reports.
-            Dim imagen(CInt(msFoto.Length) - 1) As Byte
-            msFoto.Read(imagen, 0, CInt(msFoto.Length))
-            msFoto.Close()
-            msFoto = Nothing
+            Dim imagen(CInt(fsFoto.Length) - 1) As Byte
+            fsFoto.Read(imagen, 0, CInt(fsFoto.Length))
+            fsFoto.Close()
+            fsFoto = Nothing
 
             ' Puedo insertar una imagen con un parametro de cualquier 
             'otro tipo, como un simple String.
-            NGSQL.EjecutarProcedimientoAlmacenado(pNombreCampoFoto, imagen, pidResidente, NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia)
+            NGSQL.EjecutarProcedimientoAlmacenado(pNombreProcedimiento, imagen, pidResidente, NEGGeneralAdvGrid.Grid.tipoAcceso.Residencia)
             Return True
         Catch ex As Exception
             MessageBox.Show(ex.Message, "GuardarFoto", MessageBoxButtons.OK, MessageBoxIcon.Information)
